@@ -372,5 +372,28 @@ namespace CADXLib
         extern double ICadXDimProp.lineThickness { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
         extern int ICadXDimProp.headType { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
         extern int ICadXDimProp.cmykColor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+
+        // Events
+        public virtual extern event _DCadXEvents_DblClickEventHandler DblClick;
+        public virtual extern event _DCadXEvents_MouseDownEventHandler MouseDown;
+        public virtual extern event _DCadXEvents_MouseMoveEventHandler MouseMove;
+        public virtual extern event _DCadXEvents_MouseUpEventHandler MouseUp;
+        public virtual extern event _DCadXEvents_TextAnnAddedEventHandler TextAnnAdded;
+        public virtual extern event _DCadXEvents_ArrowAnnAddedEventHandler ArrowAnnAdded;
+        public virtual extern event _DCadXEvents_DistDimAddedEventHandler DistDimAdded;
+        public virtual extern event _DCadXEvents_AngleDimAddedEventHandler AngleDimAdded;
+        public virtual extern event _DCadXEvents_RadiusDimAddedEventHandler RadiusDimAdded;
+        public virtual extern event _DCadXEvents_GraphicImageAddedEventHandler GraphicImageAdded;
+        public virtual extern event _DCadXEvents_ItemScaledEventHandler ItemScaled;
+        public virtual extern event _DCadXEvents_ItemSelectedEventHandler ItemSelected;
+        public virtual extern event _DCadXEvents_ItemDeletedEventHandler ItemDeleted;
+        public virtual extern event _DCadXEvents_ItemRedoneEventHandler ItemRedone;
+        public virtual extern event _DCadXEvents_ItemMovedEventHandler ItemMoved;
+        public virtual extern event _DCadXEvents_ZoomInEventHandler ZoomIn;
+        public virtual extern event _DCadXEvents_ZoomOutEventHandler ZoomOut;
+        public virtual extern event _DCadXEvents_ScaleToFitEventHandler ScaleToFit;
+        public virtual extern event _DCadXEvents_RotateRight90EventHandler RotateRight90;
+        public virtual extern event _DCadXEvents_RotateGenEventHandler RotateGen;
+        public virtual extern event _DCadXEvents_ItemUndoneEventHandler ItemUndone;
     }
 }

@@ -98,7 +98,7 @@ Public Class claDataConfigArtios
       Return False
     End If
 
-    If Not My.Computer.FileSystem.DirectoryExists(_Config_Directory) Then
+    If Not FileIO.FileSystem.DirectoryExists(_Config_Directory) Then
       _ErrorMsg = String.Format("Le répertoire {0} n'existe pas", _Config_Directory)
       Return False
     End If
@@ -106,7 +106,7 @@ Public Class claDataConfigArtios
     Try
       ' Files load one by one. The first exception ends the loop, and rows from files already read
       ' stay in the dataset.
-      For Each p_FileName In My.Computer.FileSystem.GetFiles(_Config_Directory, FileIO.SearchOption.SearchTopLevelOnly, FileFilter)
+      For Each p_FileName In FileIO.FileSystem.GetFiles(_Config_Directory, FileIO.SearchOption.SearchTopLevelOnly, FileFilter)
         f_Charger_1_Fichier(ds, p_FileName)
       Next
     Catch ex As Exception
@@ -346,7 +346,7 @@ Public Class claDataConfigArtios
     ' Any failure, including a missing file, is swallowed, and the caller gets no signal.
     Try
 
-      My.Computer.FileSystem.DeleteFile(v_FileName)
+      FileIO.FileSystem.DeleteFile(v_FileName)
     Catch
     End Try
   End Sub

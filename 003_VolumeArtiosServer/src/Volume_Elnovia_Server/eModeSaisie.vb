@@ -1,4 +1,4 @@
-Namespace Volume_Elnovia_Server
+Namespace Volume_Artios_Server
     ''' <summary>
     ''' Byte-backed enum; an unassigned variable defaults to Inactive, value 0.
     ''' </summary>

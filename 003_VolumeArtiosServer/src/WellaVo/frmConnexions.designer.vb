@@ -1,4 +1,4 @@
-Namespace WellaVo
+Namespace Volume_Artios_Server
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmConnexions
     Inherits System.Windows.Forms.Form

@@ -8,7 +8,7 @@ Option Strict Off
 
 Imports CalreVo.Kernel
 
-Namespace WellaVo
+Namespace Volume_Artios_Server
 Public Class frmConnexions
 
     ''' <summary>
