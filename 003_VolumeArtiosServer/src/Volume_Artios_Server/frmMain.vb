@@ -77,6 +77,7 @@ Public Class frmMain
 
         ' Add any initialization after the InitializeComponent() call.
         _oWinMain = New claWinMain()
+        AddHandler Application.ThreadException, AddressOf _oWinMain.OnApplicationError
 
         ' Runs after InitializeComponent, since it sets control texts, and after _oWinMain exists.
         Formulaire_Initialiser()
