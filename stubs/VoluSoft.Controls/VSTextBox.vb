@@ -9,9 +9,10 @@ End Enum
 Public Class VSTextBox
     Inherits UserControl
 
-    Private ReadOnly _Label As New Label With {.TextAlign = ContentAlignment.MiddleLeft, .AutoEllipsis = True}
+    Private ReadOnly _Label As New Label With {.TextAlign = ContentAlignment.MiddleLeft}
     Private ReadOnly _Box As New TextBox
-    Private ReadOnly _Button As New Button With {.Width = 24, .Visible = False}
+    Private Const LARGEUR_BOUTON As Integer = 24
+    Private ReadOnly _Button As New Button With {.Visible = False}
     Private _BoxWidth As Integer = 100
     Private _DerniereValeurValide As String = ""
 
@@ -93,11 +94,14 @@ Public Class VSTextBox
         End Set
     End Property
 
+    Private _RbtnVisible As Boolean
+
     Public Property RbtnVisible As Boolean
         Get
-            Return _Button.Visible
+            Return _RbtnVisible
         End Get
         Set(ByVal value As Boolean)
+            _RbtnVisible = value
             _Button.Visible = value
             PerformLayout()
         End Set
@@ -133,7 +137,7 @@ Public Class VSTextBox
     End Sub
 
     Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
-        Dim l_Bouton As Integer = If(_Button.Visible, _Button.Width, 0)
+        Dim l_Bouton As Integer = If(_RbtnVisible, LARGEUR_BOUTON, 0)
         Dim l_Boite As Integer = Math.Min(_BoxWidth, Width - l_Bouton)
         Dim l_Libelle As Integer = If(Autoscaling, Width - l_Boite - l_Bouton, Math.Min(_Label.PreferredWidth, Width - l_Boite - l_Bouton))
         _Label.SetBounds(0, 0, l_Libelle, Height)
