@@ -17,7 +17,9 @@ Public Class ClaTcpClient
         Return Essayer(Sub()
                            Deconnexion_Serveur()
                            _Client = New TcpClient()
-                           If Not _Client.ConnectAsync(Nom_serveur, Numero_Port).Wait(DELAI_MS) Then Throw New TimeoutException("Connexion au serveur " & Nom_serveur & ":" & Numero_Port & " : délai dépassé")
+                           ' The machine's own name is reached on loopback, where the servers of this machine listen.
+                           Dim l_Hote As String = If(String.Equals(Nom_serveur, Environment.MachineName, StringComparison.OrdinalIgnoreCase), "localhost", Nom_serveur)
+                           If Not _Client.ConnectAsync(l_Hote, Numero_Port).Wait(DELAI_MS) Then Throw New TimeoutException("Connexion au serveur " & Nom_serveur & ":" & Numero_Port & " : délai dépassé")
                            _Client.ReceiveTimeout = DELAI_MS
                            _Client.SendTimeout = DELAI_MS
                            Dim l_Flux As NetworkStream = _Client.GetStream()

@@ -40,7 +40,7 @@ Partial Class frmConnexions
         Me.lvw_Connexions.AutoArrange = False
         Me.lvw_Connexions.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lvw_Connexions.GridLines = True
-        Me.lvw_Connexions.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
+        Me.lvw_Connexions.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Clickable
         Me.lvw_Connexions.Location = New System.Drawing.Point(0, 43)
         Me.lvw_Connexions.MultiSelect = False
         Me.lvw_Connexions.Name = "lvw_Connexions"
