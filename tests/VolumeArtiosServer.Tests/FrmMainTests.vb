@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Reflection
+Imports Microsoft.VisualBasic.ApplicationServices
 Imports Volume_Artios_Server
 
 Public Class FrmMainTests
@@ -30,8 +32,7 @@ Public Class FrmMainTests
         File.WriteAllText(Path.Combine(l_Programmes, "notepad.exe"), "#!/bin/sh" & vbLf & "echo ""$*"" > " & l_Recu & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(l_Programmes, "notepad.exe")).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", l_Programmes & ":" & Environment.GetEnvironmentVariable("PATH"))
-        Dim l_Journal As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData),
-                                               "Volume", "Volume_Artios_Server", "Volume_Artios_Server_log.txt")
+        Dim l_Journal As String = CheminJournal()
         Directory.CreateDirectory(Path.GetDirectoryName(l_Journal))
         File.AppendAllText(l_Journal, "")
 
@@ -43,5 +44,41 @@ Public Class FrmMainTests
             Threading.Thread.Sleep(100)
         Next
         Assert.Equal(l_Journal, File.ReadAllText(l_Recu).Trim())
+    End Sub
+
+    <Fact>
+    Public Sub Le_programme_d_indexation_est_lance_depuis_le_dossier_du_moniteur()
+        NouveauxParametres()
+        ' The test host is this process' entry assembly; the program's own is the monitor, beside the indexer.
+        Dim l_Application As Object = GetType(frmMain).Assembly.GetType("My.MyProject") _
+            .GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        GetType(ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .SetValue(l_Application, New AssemblyInfo(GetType(frmMain).Assembly))
+        Dim l_Avant As Integer = If(File.Exists(CheminJournal()), File.ReadAllLines(CheminJournal()).Length, 0)
+        Using l_Form As New frmMain()
+            Appeler(l_Form, "Action_Indexer")
+        End Using
+        Dim l_Nouvelles As String() = {}
+        For l_i As Integer = 1 To 50
+            If File.Exists(CheminJournal()) Then l_Nouvelles = File.ReadAllLines(CheminJournal()).Skip(l_Avant).ToArray()
+            If l_Nouvelles.Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains(l_Nouvelles, Function(l) l.EndsWith(" i>Programme d'indexation lancé"))
+    End Sub
+
+    <Fact>
+    Public Sub Fermer_cache_la_fenetre_dans_la_zone_de_notification_et_Quitter_la_ferme()
+        NouveauxParametres()
+        Using l_Form As New frmMain()
+            l_Form.Show()
+            Appeler(l_Form, "mnu_Quitter_Click", Nothing, EventArgs.Empty)
+            Application.DoEvents()
+            Assert.False(l_Form.IsDisposed)
+            Assert.False(l_Form.Visible)
+
+            Appeler(l_Form, "ts_pop_Quitter_Click", Nothing, EventArgs.Empty)
+            Assert.True(l_Form.IsDisposed)
+        End Using
     End Sub
 End Class

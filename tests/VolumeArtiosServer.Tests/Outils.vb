@@ -17,6 +17,12 @@ Public Module Outils
         Return CalreVo.Kernel.claXmlIniManager.CommonFolder
     End Function
 
+    ''' <summary>The activity log, where the server and the indexer write and the monitor's journal opens.</summary>
+    Public Function CheminJournal() As String
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData),
+                            "Volume", "Volume_Artios_Server", "Volume_Artios_Server_log.txt")
+    End Function
+
     Public Sub Ecrire(ByVal p_Objet As Object, ByVal p_Champ As String, ByVal p_Valeur As Object)
         p_Objet.GetType().GetField(p_Champ, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(p_Objet, p_Valeur)
     End Sub

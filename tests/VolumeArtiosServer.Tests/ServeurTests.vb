@@ -34,6 +34,20 @@ Public Class ServeurTests
     End Sub
 
     <Fact>
+    Public Sub Les_evenements_du_service_listent_son_demarrage()
+        ' Mono keeps the Application event log in this folder, for the server started below and for the monitor.
+        Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & NouveauDossier())
+        Using l_Moniteur As New MoniteurDeTest(5, True)
+            For l_i As Integer = 1 To 50
+                l_Moniteur.Form.Console_Voir_Evenements_Service()
+                If l_Moniteur.Messages().Length > 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.EndsWith("> Service Volume_Artios_Server démarré", l_Moniteur.Messages().Single())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Le_mode_verbeux_est_bascule_et_affiche()
         Using l_Moniteur As New MoniteurDeTest(5, True)
             Dim l_Form As frmMain = l_Moniteur.Form

@@ -2,7 +2,6 @@ Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports VoluSoft
-Imports CalreVo
 Imports VoluSoft.Controls
 Imports Volume_Artios_Server
 
