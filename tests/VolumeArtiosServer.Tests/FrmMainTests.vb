@@ -39,10 +39,7 @@ Public Class FrmMainTests
         Using l_Form As New frmMain()
             Appeler(l_Form, "Action_Afficher_Journal_Activite")
         End Using
-        For l_i As Integer = 1 To 50
-            If File.Exists(l_Recu) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Attendre(Function() File.Exists(l_Recu))
         Assert.Equal(l_Journal, File.ReadAllText(l_Recu).Trim())
     End Sub
 
@@ -54,17 +51,14 @@ Public Class FrmMainTests
             .GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         GetType(ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance) _
             .SetValue(l_Application, New AssemblyInfo(GetType(frmMain).Assembly))
-        Dim l_Avant As Integer = If(File.Exists(CheminJournal()), File.ReadAllLines(CheminJournal()).Length, 0)
+        Dim l_Journal As String = CheminJournal()
+        Dim l_Avant As Integer = If(File.Exists(l_Journal), File.ReadAllLines(l_Journal).Length, 0)
         Using l_Form As New frmMain()
             Appeler(l_Form, "Action_Indexer")
         End Using
-        Dim l_Nouvelles As String() = {}
-        For l_i As Integer = 1 To 50
-            If File.Exists(CheminJournal()) Then l_Nouvelles = File.ReadAllLines(CheminJournal()).Skip(l_Avant).ToArray()
-            If l_Nouvelles.Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Contains(l_Nouvelles, Function(l) l.EndsWith(" i>Programme d'indexation lancé"))
+        Dim l_Nouvelles = Function() If(File.Exists(l_Journal), File.ReadAllLines(l_Journal).Skip(l_Avant).ToArray(), {})
+        Attendre(Function() l_Nouvelles().Length > 0)
+        Assert.Contains(l_Nouvelles(), Function(l) l.EndsWith(" i>Programme d'indexation lancé"))
     End Sub
 
     <Fact>

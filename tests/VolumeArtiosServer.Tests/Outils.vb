@@ -23,6 +23,14 @@ Public Module Outils
                             "Volume", "Volume_Artios_Server", "Volume_Artios_Server_log.txt")
     End Function
 
+    ''' <summary>Waits up to 5 seconds for what another process does, checking every 100 ms.</summary>
+    Public Sub Attendre(ByVal p_Condition As Func(Of Boolean))
+        For l_i As Integer = 1 To 50
+            If p_Condition() Then Return
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
     Public Sub Ecrire(ByVal p_Objet As Object, ByVal p_Champ As String, ByVal p_Valeur As Object)
         p_Objet.GetType().GetField(p_Champ, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(p_Objet, p_Valeur)
     End Sub

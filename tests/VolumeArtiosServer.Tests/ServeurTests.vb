@@ -38,11 +38,10 @@ Public Class ServeurTests
         ' Mono keeps the Application event log in this folder, for the server started below and for the monitor.
         Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & NouveauDossier())
         Using l_Moniteur As New MoniteurDeTest(5, True)
-            For l_i As Integer = 1 To 50
-                l_Moniteur.Form.Console_Voir_Evenements_Service()
-                If l_Moniteur.Messages().Length > 0 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
+            Attendre(Function()
+                         l_Moniteur.Form.Console_Voir_Evenements_Service()
+                         Return l_Moniteur.Messages().Length > 0
+                     End Function)
             Assert.EndsWith("> Service Volume_Artios_Server démarré", l_Moniteur.Messages().Single())
         End Using
     End Sub
