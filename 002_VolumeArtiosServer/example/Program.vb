@@ -45,7 +45,7 @@ Module Program
 
         Console.WriteLine("Load : {0} {1} ; {2} configuration(s), {3} overlay(s), {4} champ(s)", l_oConfig.Load(l_ds), l_oConfig.ErrorMsg,
                           l_ds.CONFIG_ARTIOS.Count, l_ds.CONFIG_OVERLAYS.Count, l_ds.CONFIG_CHAMPS.Count)
-        l_oConfig.Delete_Fichier(l_ds.CONFIG_ARTIOS.FindByNUM_CONFIG(2))
+        Console.WriteLine("Delete_Fichier : {0} {1}", l_oConfig.Delete_Fichier(l_ds.CONFIG_ARTIOS.FindByNUM_CONFIG(2)), l_oConfig.ErrorMsg)
         Console.WriteLine("Après Delete_Fichier, Load : {0} {1} ; {2} configuration(s)", l_oConfig.Load(l_ds), l_oConfig.ErrorMsg, l_ds.CONFIG_ARTIOS.Count)
 
         ' A client workstation connects (001, encrypted), then keeps its last contact fresh with 000.
@@ -58,7 +58,7 @@ Module Program
             Exit Sub
         End If
         Console.WriteLine("Connecté au port {0}", l_Port)
-        ' Gestion_Reponse_Serveur does not know the refusal ERROR_604, so the reply itself is checked too.
+        ' A refusal, such as ERROR_604 when all licences are taken, ends the example.
         If Envoyer(l_oProto, l_oClient, "0303001").StartsWith("ERROR_") Then
             l_oClient.Deconnexion_Serveur()
             Exit Sub

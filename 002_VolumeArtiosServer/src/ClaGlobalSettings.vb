@@ -113,6 +113,11 @@ Public Class claGlobalSettings
                 bHasChanged = True
             End If
 
+            If Not .KeyExists(SECTION_CADX, KEY_CADX_TEMPS_ATTENTE_ENTRE_ESSAIS) Then
+                .SetValue(SECTION_CADX, KEY_CADX_TEMPS_ATTENTE_ENTRE_ESSAIS, "")
+                bHasChanged = True
+            End If
+
             If bHasChanged Then
                 .Save()
             End If

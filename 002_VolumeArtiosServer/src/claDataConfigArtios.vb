@@ -167,12 +167,12 @@ Public Class claDataConfigArtios
       .IMAGE_DIRECTORY = _oXmlManager.GetValue(SECTION_EXCHANGE, KEY_IMAGE_DIRECTORY, "")
       .IMAGE_WITHOUT_DIM = CType(_oXmlManager.GetValue(SECTION_EXCHANGE, KEY_IMAGE_WITHOUT_DIM, "False"), Boolean)
       .VRML_DIRECTORY = _oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VRML_DIRECTORY, "")
-      .VOLUEDIT_IMAGE = CType(_oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VOLUEDIT_IMAGE, ""), Boolean)
+      .VOLUEDIT_IMAGE = CType(_oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VOLUEDIT_IMAGE, "False"), Boolean)
       .VOLUEDIT_DIRECTORY = _oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VOLUEDIT_DIRECTORY, "")
-      .VOLUEDIT_WIDTH = CType(_oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VOLUEDIT_WIDTH, ""), Short)
+      .VOLUEDIT_WIDTH = CType(_oXmlManager.GetValue(SECTION_EXCHANGE, KEY_VOLUEDIT_WIDTH, "0"), Short)
 
-      .OVERLAYS = CType(_oXmlManager.GetValue(SECTION_OVERLAYS, KEY_OVERLAYS, ""), Short)
-      .CUSTOM_FIELDS = CType(_oXmlManager.GetValue(SECTION_CUSTOM_FIELDS, KEY_CUSTOM_FIELDS, ""), Short)
+      .OVERLAYS = CType(_oXmlManager.GetValue(SECTION_OVERLAYS, KEY_OVERLAYS, "0"), Short)
+      .CUSTOM_FIELDS = CType(_oXmlManager.GetValue(SECTION_CUSTOM_FIELDS, KEY_CUSTOM_FIELDS, "0"), Short)
 
     End With
     ' The header row is added before its overlays and fields. If a later step throws, the row
@@ -341,15 +341,19 @@ Public Class claDataConfigArtios
     _oXmlManager.Save()
   End Sub
 
-  Public Sub Delete_Fichier(ByVal p_Row As dsConfigArtios0.CONFIG_ARTIOSRow)
+  Public Function Delete_Fichier(ByVal p_Row As dsConfigArtios0.CONFIG_ARTIOSRow) As Boolean
     Dim v_FileName As String = _Config_Directory & "\" & PREFIXE_FICHIER & "." & p_Row.NUM_CONFIG.ToString & ".xml"
-    ' Any failure, including a missing file, is swallowed, and the caller gets no signal.
+    _ErrorMsg = ""
+    ' Any failure, including a missing file, returns False with its reason in ErrorMsg.
     Try
 
       FileIO.FileSystem.DeleteFile(v_FileName)
-    Catch
+    Catch ex As Exception
+      _ErrorMsg = String.Format("Erreur lors de la suppression du fichier {0} : {1} ", v_FileName, ex.Message)
+      Return False
     End Try
-  End Sub
+    Return True
+  End Function
 
   ''' <summary>
   ''' Takes the config number from the file name, not from the file content. For

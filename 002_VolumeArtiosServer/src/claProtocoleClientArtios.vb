@@ -132,10 +132,13 @@ Public Class claProtocoleClientArtios
                 p_Msg_Erreur = _oLocal.GetText(_IdRes, "_#0000", "Serveur fermé, veuillez contacter votre administrateur - (Erreur %1)", Code_Erreur)
                 bError = True
             Case Else
-                Code_Erreur = p_Reponse_Serveur.Substring(_Erreur.Length, 4)
+                Code_Erreur = Mid(p_Reponse_Serveur, _Erreur.Length + 1, 4)
                 Select Case Code_Erreur
                     Case "1006" ' Chemin Répertoire Artios inexistant
                         p_Msg_Erreur = _oLocal.GetText(_IdRes, "_#0000", "L'étude Artios n'a pas pu être trouvée dans le répertoire paramétré (Erreur %1)", Code_Erreur)
+                        bError = True
+                    Case Else
+                        p_Msg_Erreur = _oLocal.GetText(_IdRes, "_#0000", "Veuillez contacter votre administrateur - Erreur Protocole %1", p_Reponse_Serveur.Substring(_Erreur.Length))
                         bError = True
                 End Select
         End Select

@@ -76,6 +76,23 @@ Public Class DataConfigArtiosTests
     End Sub
 
     <Fact>
+    Public Sub Un_fichier_sans_les_cles_voluedit_ni_les_nombres_est_charge()
+        Dim l_Dossier As String = NouveauDossier()
+        Dim l_Fichier As New CalreVo.Kernel.claXmlIniManager
+        l_Fichier.Load_ThisPath(IO.Path.Combine(l_Dossier, "artios.config.env.3.xml"))
+        l_Fichier.SetValue("env", "nom.env", "Ancien")
+        l_Fichier.Save()
+
+        Dim l_Donnees As New claDataConfigArtios(l_Dossier)
+        Dim l_Relu As New dsConfigArtios0
+        Assert.True(l_Donnees.Load(l_Relu), l_Donnees.ErrorMsg)
+        Dim l_Config As dsConfigArtios0.CONFIG_ARTIOSRow = l_Relu.CONFIG_ARTIOS.Single()
+        Assert.Equal("Ancien", l_Config.NOM_ENV)
+        Assert.False(l_Config.VOLUEDIT_IMAGE)
+        Assert.Equal({0S, 0S, 0S}, {l_Config.VOLUEDIT_WIDTH, l_Config.OVERLAYS, l_Config.CUSTOM_FIELDS})
+    End Sub
+
+    <Fact>
     Public Sub Le_chargement_signale_un_repertoire_vide_ou_absent()
         Dim l_Ds As New dsConfigArtios0
         Dim l_Donnees As New claDataConfigArtios("")

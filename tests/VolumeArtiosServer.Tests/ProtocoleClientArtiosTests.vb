@@ -70,7 +70,8 @@ Public Class ProtocoleClientArtiosTests
     <InlineData("ERROR_610", False, True, False)>
     <InlineData("ERROR_611:fermé", True, False, False)>
     <InlineData("ERROR_1006", True, False, False)>
-    <InlineData("ERROR_604:refus", False, False, False)>
+    <InlineData("ERROR_604:refus", True, False, False)>
+    <InlineData("ERROR_604", True, False, False)>
     Public Sub Les_erreurs_du_serveur_sont_interpretees(ByVal p_Reponse As String, ByVal p_Erreur As Boolean, ByVal p_Reconnexion As Boolean, ByVal p_Licence As Boolean)
         Dim l_Message As String = Nothing
         Dim l_Reconnexion, l_Licence As Boolean
