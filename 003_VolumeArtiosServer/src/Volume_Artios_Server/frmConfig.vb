@@ -268,6 +268,7 @@ Public Class frmConfig
                 txt_RepertoireArtios.BoxText = oDia.SelectedPath
             End If
         End If
+        oDia.Dispose()
     End Sub
 #End Region
 
@@ -292,6 +293,8 @@ Public Class frmConfig
                 End If
             Next
         End If
+        objCollection.Dispose()
+        objSearcher.Dispose()
     End Function
     ''' <summary>
     ''' Returns False only when the drive is mapped but has no provider path; unmapped drives and
@@ -359,6 +362,8 @@ Public Class frmConfig
                 Exit For
             End If
         Next
+        objCollection.Dispose()
+        objSearcher.Dispose()
         Return lResultatOK
     End Function
 #End Region

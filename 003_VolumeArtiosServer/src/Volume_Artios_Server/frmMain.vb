@@ -1115,7 +1115,7 @@ Public Class frmMain
     ' -----------------------------------------------------------
     Public Sub Console_Voir_Evenements_Service()
 
-        Dim l_EventLog As System.Diagnostics.EventLog
+        Dim l_EventLog As System.Diagnostics.EventLog = Nothing
         Dim l_EventLogEntry As System.Diagnostics.EventLogEntry
         Dim l_i As Integer
         Dim l_ListViewItem As ListViewItem = Nothing
@@ -1166,6 +1166,8 @@ Public Class frmMain
             l_ListViewItem = New ListViewItem()
             l_ListViewItem.Text = l_Ex.ToString
             lvw_Messages.Items.Add(l_ListViewItem)
+        Finally
+            If (l_EventLog IsNot Nothing) Then l_EventLog.Dispose()
         End Try
 
         lvw_Messages.ResumeLayout()
