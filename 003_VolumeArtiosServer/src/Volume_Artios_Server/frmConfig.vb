@@ -108,7 +108,7 @@ Public Class frmConfig
 
         txt_Num_Port_Serveur.ReadOnly = Not chk_Num_Port_Serveur.Checked
         If Not chk_Num_Port_Serveur.Checked Then
-            txt_Num_Port_Serveur.Text = "16000"
+            txt_Num_Port_Serveur.Text = claGlobalSettings.LISTENING_PORT_ARTIOS_SERVER_DEFAUT
         End If
     End Sub
 #End Region
@@ -138,7 +138,7 @@ Public Class frmConfig
             txt_Num_Port_Serveur.BoxText = .Artios_Listening_port
             ' Checked only for a non-default port, so a stored "16000" shows as the locked
             ' default.
-            chk_Num_Port_Serveur.Checked = (.Artios_Listening_port <> "16000")
+            chk_Num_Port_Serveur.Checked = (.Artios_Listening_port <> claGlobalSettings.LISTENING_PORT_ARTIOS_SERVER_DEFAUT)
 
             txt_RepertoireArtios.Text = .Artios_Config_Directory
 
@@ -205,7 +205,7 @@ Public Class frmConfig
                 ' The box limits the value to 1025-65535.
                 .Artios_Listening_port = txt_Num_Port_Serveur.BoxText
             Else
-                .Artios_Listening_port = "16000"
+                .Artios_Listening_port = claGlobalSettings.LISTENING_PORT_ARTIOS_SERVER_DEFAUT
             End If
             .Artios_Config_Directory = txt_RepertoireArtios.BoxText
 
@@ -301,12 +301,8 @@ Public Class frmConfig
     ''' any exception leave the path unchanged and return True.
     ''' </summary>
     Public Function Verifier_Repertoire_Reseau(ByRef p_Repertoire As String) As Boolean
-        Dim lRepertoireMappe As String
-        Dim lDernierLecteur As String = ""
+        Dim lRepertoireMappe As String = ""
         Dim lResultatOK As Boolean = True   'Par défaut, le résultat est OK
-
-        lDernierLecteur = ""
-        lRepertoireMappe = ""
 
         If Not p_Repertoire.StartsWith("\\") Then
             Try
@@ -341,8 +337,6 @@ Public Class frmConfig
 
         Dim objSearcher As New System.Management.ManagementObjectSearcher("SELECT * FROM Win32_MappedLogicalDisk")
         Dim objCollection As System.Management.ManagementObjectCollection = objSearcher.Get
-        lDernierLecteur = ""
-        lRepertoireMappe = ""
         lResultatOK = False 'Par défaut, pas trouvé le lecteur
 
         ' The drive is uppercased to match the names WMI returns, e.g. "z:\Conf" gives "Z:".
