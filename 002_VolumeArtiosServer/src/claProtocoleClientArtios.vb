@@ -115,7 +115,6 @@ Public Class claProtocoleClientArtios
         Dim bError As Boolean = False
         Dim Code_Erreur As String
 
-        Code_Erreur = ""
         Code_Erreur = p_Reponse_Serveur.Substring(_Erreur.Length, 3)
 
         Select Case Code_Erreur

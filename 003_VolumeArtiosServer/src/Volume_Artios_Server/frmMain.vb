@@ -1282,8 +1282,6 @@ Public Class frmMain
             l_Resultat = Me._Text_Yesterday & " " & l_Resultat.Substring(1)
         ElseIf (l_Resultat.StartsWith("<")) Then
             l_Resultat = l_Resultat.Substring(1)
-        Else
-            l_Resultat = l_Resultat
         End If
 
         ' Only the first marker kind found, tested in this order, gets its suffix. Replace still
@@ -1594,7 +1592,7 @@ Public Class frmMain
     '
     ' PURPOSE : 
     ' -----------------------------------------------------------
-    Private Sub btn_Raffraichir_Click(sender As System.Object, e As System.EventArgs) Handles btn_Rafraichir.Click
+    Private Sub btn_Rafraichir_Click(sender As System.Object, e As System.EventArgs) Handles btn_Rafraichir.Click
 
         Formulaire_Rafraichir()
 

@@ -154,7 +154,7 @@ Public Class claWinMain
   ''' This reads True until Initialiser_Application runs; the argument scan then resets it to False.
   ''' </summary>
   Private _Argument_Background As Boolean = True
-  Public ReadOnly Property Argument_Background As Object
+  Public ReadOnly Property Argument_Background As Boolean
     Get
       Return _Argument_Background
     End Get
